@@ -1,0 +1,16 @@
+''' <summary>
+''' Borderless, topmost form laid out by InitializeComponent; adds no behaviour.
+''' </summary>
+Public Class update
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+End Class
