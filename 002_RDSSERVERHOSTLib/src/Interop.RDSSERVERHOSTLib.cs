@@ -68,6 +68,18 @@ namespace RDSSERVERHOSTLib
         [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [global::System.Runtime.InteropServices.DispId(7)]
         public virtual extern void Disconnect();
+        
+        [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public virtual extern void add_ClientConnected(_ISAFRemoteDesktopSessionEvents_ClientConnectedEventHandler handler);
+        
+        [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public virtual extern void remove_ClientConnected(_ISAFRemoteDesktopSessionEvents_ClientConnectedEventHandler handler);
+        
+        [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public virtual extern void add_ClientDisconnected(_ISAFRemoteDesktopSessionEvents_ClientDisconnectedEventHandler handler);
+        
+        [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public virtual extern void remove_ClientDisconnected(_ISAFRemoteDesktopSessionEvents_ClientDisconnectedEventHandler handler);
         #endregion
     }
 
@@ -141,6 +153,12 @@ namespace RDSSERVERHOSTLib
         [global::System.Runtime.InteropServices.DispId(4)]
         [return: global::System.Runtime.InteropServices.MarshalAs(global::System.Runtime.InteropServices.UnmanagedType.BStr)]
         public virtual extern string ReceiveChannelData();
+        
+        [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public virtual extern void add_ChannelDataReady(_ISAFRemoteDesktopDataChannelEvents_ChannelDataReadyEventHandler handler);
+        
+        [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        public virtual extern void remove_ChannelDataReady(_ISAFRemoteDesktopDataChannelEvents_ChannelDataReadyEventHandler handler);
         #endregion
     }
 
