@@ -71,8 +71,8 @@ namespace RDSSERVERHOSTLib
     {
         #region Methods
         /// <summary>
-        /// Unadvises every sink still advised and releases the connection point. Nothing it meets
-        /// is thrown on, because Dispose and the finalizer must not fail.
+        /// Unadvises every sink still advised and releases the connection point. It never throws,
+        /// because Dispose, which calls it, must not fail.
         /// </summary>
         public void Finalize()
         {
