@@ -61,7 +61,7 @@ Public Class Submit
 
     End Sub
 
-    Private Sub ListBox1_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub ListBox1_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles ListBox1.HelpRequested
         MessageBox.Show("A search engine is a program that searches through some dataset. In the context of the Web, the word search engine is most often used for search forms that search through databases of HTML documents gathered by a robot.", "Search Engine", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 

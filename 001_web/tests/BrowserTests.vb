@@ -39,6 +39,8 @@ Public Class BrowserTests
         Assert.Equal("http://www.google.com/addurl.html", submission.AxWebBrowser1.LocationURL)
         submission.ListBox1.SelectedIndex = 77
         Assert.Equal("http://www.uwad.com/search/addurl.htm", submission.AxWebBrowser1.LocationURL)
+        Dim pressF1 As Action = Sub() GetType(Control).GetMethod("OnHelpRequested", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(submission.ListBox1, New Object() {New HelpEventArgs(Point.Empty)})
+        Assert.Equal(New String() {"Search Engine"}, Answering(DialogResult.OK, pressF1))
         submission.Close()
         Assert.False(submission.IsDisposed)
         Assert.False(submission.Visible)
