@@ -95,25 +95,21 @@ namespace RdsHost
 
         public SAFRemoteDesktopSession CreateRemoteDesktopSession(REMOTE_DESKTOP_SHARING_CLASS SharingClass, int fEnableCallback, int timeOut, string userHelpBlob)
         {
-            openSession = new RemoteDesktopSession(SharingClass, timeOut, userHelpBlob);
+            openSession = new RemoteDesktopSession();
             return openSession;
         }
 
         public void CloseRemoteDesktopSession(SAFRemoteDesktopSession pRemoteDesktopSession)
         {
             pRemoteDesktopSession.CloseRemoteDesktopSession();
-            if (pRemoteDesktopSession == openSession)
-            {
-                openSession = null;
-            }
         }
 
         /// <summary>
-        /// Connects the expert to the open session; 0 is success.
+        /// Connects the expert to the last session created, unless it is closed; 0 is success.
         /// </summary>
         public int ConnectToExpert(string expertConnectParm, int timeOut)
         {
-            if (openSession == null)
+            if (openSession == null || openSession.Closed)
             {
                 throw new InvalidOperationException("No session is open.");
             }
@@ -130,16 +126,6 @@ namespace RdsHost
         private readonly ConnectionPoint events = new ConnectionPoint(typeof(_ISAFRemoteDesktopSessionEvents));
         private _ISAFRemoteDesktopSessionEvents_Event provider;
 
-        public RemoteDesktopSession(REMOTE_DESKTOP_SHARING_CLASS sharingClass, int timeOut, string userHelpBlob)
-        {
-            SharingClass = sharingClass;
-            TimeOut = timeOut;
-            UserHelpBlob = userHelpBlob;
-        }
-
-        public REMOTE_DESKTOP_SHARING_CLASS SharingClass { get; private set; }
-        public int TimeOut { get; private set; }
-        public string UserHelpBlob { get; private set; }
         public bool Closed { get; private set; }
 
         private _ISAFRemoteDesktopSessionEvents_Event Provider
