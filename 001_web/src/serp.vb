@@ -39,7 +39,7 @@ Public Class serp
 
         AxWebBrowser1.Navigate( _
          "http://www.keyrank.example/keypos.php?terms=" & _
-         k & "&target=" & wu)
+         WebUtility.UrlEncode(k) & "&target=" & wu)
         ' The wait cursor is set by DownloadBegin and cleared on DocumentComplete. This reset runs
         ' right after Navigate starts.
         Cursor.Current = Cursors.Default
@@ -100,6 +100,7 @@ Public Class serp
                 Exit Do
             End If
         Loop
+        r.Close()
         ' Rank keeps its count when nothing is found. False is also returned, after a message box,
         ' on a bad URL or a network error.
         Return findFlag
@@ -154,6 +155,7 @@ Public Class serp
                 Exit Do
             End If
         Loop
+        r.Close()
         Return findFlag
     End Function
 
@@ -202,12 +204,12 @@ Public Class serp
             s = reader.ReadLine
             If s Is Nothing Then Exit Do
             Try
-                ' The inner loop ends only through the GoTo, or when Mid throws ArgumentException
-                ' because a start below 1 was passed (IndexOf returned 0 or -1). The empty Catch
-                ' then moves on to the next line.
+                ' The inner loop ends only through the GoTo, or when Mid or IndexOf throws
+                ' ArgumentException because no "<h3>" is left, or no "</h3>" after it. The empty
+                ' Catch then moves on to the next line.
                 If s.IndexOf("<h3>") >= 0 And s.IndexOf("</h3>") >= 0 Then
                     Do
-10:                     h3Filed = Mid(s, s.IndexOf("<h3>"), s.IndexOf("</h3>"))
+10:                     h3Filed = Mid(s, s.IndexOf("<h3>") + 5, s.IndexOf("</h3>", s.IndexOf("<h3>")) - s.IndexOf("<h3>") - 4)
                         If InStr(h3Filed, url) > 0 Then
                             findFlag = True
                             GoTo exitFunction
@@ -224,6 +226,7 @@ Public Class serp
             End Try
         Loop
 exitFunction:
+        r.Close()
 
         Return findFlag
 

@@ -68,7 +68,7 @@ Public Class BrowserTests
         Assert.Equal("", analyzer.AxWebBrowser1.LocationURL)
         analyzer.TextBox1.Text = "seo tools"
         Raise(analyzer, "Button1_Click")
-        Assert.Equal("http://www.keyrank.example/keypos.php?terms=seo tools&target=example.com", analyzer.AxWebBrowser1.LocationURL)
+        Assert.Equal("http://www.keyrank.example/keypos.php?terms=seo+tools&target=example.com", analyzer.AxWebBrowser1.LocationURL)
         analyzer.ListBox1.Items.Add("tea")
         analyzer.ListBox1.SelectedIndex = 0
         Assert.Equal("http://www.keyrank.example/keypos.php?terms=tea&target=example.com", analyzer.AxWebBrowser1.LocationURL)
@@ -82,11 +82,52 @@ Public Class BrowserTests
         Return New Uri(file).AbsoluteUri
     End Function
 
+    ''' <summary>
+    ''' Serves the results page over HTTP and returns what check finds at its address, three
+    ''' times: one more than the connections a host gets at once.
+    ''' </summary>
+    Private Shared Function ChecksOverHttp(ByVal results As String, ByVal check As Func(Of String, Boolean)) As List(Of Boolean)
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim address As String = "http://127.0.0.1:" & CType(free.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        free.Stop()
+        Dim listener As New Net.HttpListener
+        listener.Prefixes.Add(address)
+        listener.Start()
+        Dim body() As Byte = System.IO.File.ReadAllBytes(New Uri(results).LocalPath)
+        Dim serving As New Threading.Thread(Sub()
+                                                Try
+                                                    While True
+                                                        Dim context As Net.HttpListenerContext = listener.GetContext()
+                                                        context.Response.OutputStream.Write(body, 0, body.Length)
+                                                        context.Response.Close()
+                                                    End While
+                                                Catch ex As Exception
+                                                End Try
+                                            End Sub) With {.IsBackground = True}
+        serving.Start()
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = Nothing
+        Dim found As New List(Of Boolean)
+        Try
+            Answering(DialogResult.OK, Sub()
+                                           For i As Integer = 1 To 3
+                                               found.Add(check(address))
+                                           Next
+                                       End Sub)
+            Return found
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+            listener.Close()
+        End Try
+    End Function
+
     <Fact>
     Sub Google1FindsAListedUrl()
         Dim results As String = Page("<a class=l href=http://other.example/>Other</a>" & vbLf & "<a class=l href=http://www.my-site.example/>Mine</a>")
         Assert.True(New serp().google1(results, "my-site.example"))
         Assert.False(New serp().google1(results, "missing.example"))
+        Assert.Equal({True, True, True}, ChecksOverHttp(results, Function(address) New serp().google1(address, "my-site.example")))
     End Sub
 
     <Fact>
@@ -94,6 +135,7 @@ Public Class BrowserTests
         Dim results As String = Page("<a class=yschttl href=http://other.example/>Other</a>" & vbLf & "<a class=yschttl href=http://www.my-site.example/>Mine</a>")
         Assert.True(New serp().yahoo1(results, "my-site.example"))
         Assert.False(New serp().yahoo1(results, "missing.example"))
+        Assert.Equal({True, True, True}, ChecksOverHttp(results, Function(address) New serp().yahoo1(address, "my-site.example")))
     End Sub
 
     <Fact>
@@ -101,6 +143,8 @@ Public Class BrowserTests
         Dim results As String = Page("<li><h3><a href=http://other.example/>Other</a></h3><h3><a href=http://www.my-site.example/>Mine</a></h3></li>")
         Assert.True(New serp().msn1(results, "my-site.example"))
         Assert.False(New serp().msn1(results, "missing.example"))
+        Assert.Equal({True, True, True}, ChecksOverHttp(results, Function(address) New serp().msn1(address, "my-site.example")))
+        Assert.True(New serp().msn1(Page("<h3><a href=http://www.my-site.example/>Mine</a></h3>"), "my-site.example"))
     End Sub
 
     <Fact>
