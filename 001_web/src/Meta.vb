@@ -69,16 +69,16 @@ Public Class Meta
         End If
 
         If (Me.ListBox1.Enabled = True) Then
-            Me.ListBox1.ResetText()
+            Me.ListBox1.ClearSelected()
         End If
         If (Me.ListBox2.Enabled = True) Then
-            Me.ListBox2.ResetText()
+            Me.ListBox2.ClearSelected()
         End If
         If (Me.ListBox3.Enabled = True) Then
-            Me.ListBox3.ResetText()
+            Me.ListBox3.ClearSelected()
         End If
         If (Me.ListBox4.Enabled = True) Then
-            Me.ListBox4.ResetText()
+            Me.ListBox4.ClearSelected()
         End If
 
         If (Me.DateTimePicker1.Enabled = True) Then
@@ -92,46 +92,52 @@ Public Class Meta
         Dim metafile As String = "C:\DATA\MetaTags.txt"
         Cursor.Current = Cursors.WaitCursor
         ' File number 1 is used by every PrintLine below. Output mode replaces any earlier
-        ' contents of the file.
-        FileOpen(1, metafile, OpenMode.Output)
+        ' contents of the file. Without its folder nothing is written.
+        Try
+            FileOpen(1, metafile, OpenMode.Output)
+        Catch eE As System.IO.DirectoryNotFoundException
+            Cursor.Current = Cursors.Default
+            MsgBox("Sorry! I cannot write " & metafile & ".", MsgBoxStyle.Exclamation, "Error")
+            Exit Sub
+        End Try
         PrintLine(1, "<TITLE> add a title for your website here. </TITLE>")
 
         ' Every input control starts disabled in the designer. A tag is written only for a control
         ' that is enabled and not empty.
         If (Me.TextBox1.Enabled = True And Not Me.TextBox1.Text = "") Then
-            PrintLine(1, "<META NAME=" & Chr(34) & "abstract" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox1.Text & Chr(34) & ">")
+            PrintLine(1, "<META NAME=" & Chr(34) & "abstract" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox1.Text.Replace(Chr(34), "&quot;") & Chr(34) & ">")
         End If
 
         If (Me.TextBox2.Enabled = True And Not Me.TextBox2.Text = "") Then
-            PrintLine(1, "<META NAME=" & Chr(34) & "author" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox2.Text & Chr(34) & ">")
+            PrintLine(1, "<META NAME=" & Chr(34) & "author" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox2.Text.Replace(Chr(34), "&quot;") & Chr(34) & ">")
         End If
 
         If (Me.TextBox3.Enabled = True And Not Me.TextBox3.Text = "") Then
-            PrintLine(1, "<META NAME=" & Chr(34) & "copyright" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox3.Text & Chr(34) & ">")
+            PrintLine(1, "<META NAME=" & Chr(34) & "copyright" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox3.Text.Replace(Chr(34), "&quot;") & Chr(34) & ">")
         End If
 
         If (Me.TextBox4.Enabled = True And Not Me.TextBox4.Text = "") Then
-            PrintLine(1, "<META NAME=" & Chr(34) & "description" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox4.Text & Chr(34) & ">")
+            PrintLine(1, "<META NAME=" & Chr(34) & "description" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox4.Text.Replace(Chr(34), "&quot;") & Chr(34) & ">")
         End If
 
         If (Me.TextBox5.Enabled = True And Not Me.TextBox5.Text = "") Then
-            PrintLine(1, "<META NAME=" & Chr(34) & "owner" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox5.Text & Chr(34) & ">")
+            PrintLine(1, "<META NAME=" & Chr(34) & "owner" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox5.Text.Replace(Chr(34), "&quot;") & Chr(34) & ">")
         End If
 
         If (Me.TextBox6.Enabled = True And Not Me.TextBox6.Text = "") Then
-            PrintLine(1, "<META NAME=" & Chr(34) & "keywords" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox6.Text & Chr(34) & ">")
+            PrintLine(1, "<META NAME=" & Chr(34) & "keywords" & Chr(34) & " CONTENT=" & Chr(34) & Me.TextBox6.Text.Replace(Chr(34), "&quot;") & Chr(34) & ">")
         End If
 
         If (Me.TextBox7.Enabled = True And Not Me.TextBox7.Text = "") Then
             ' TextBox7 allows at most two characters, and " days" is appended: "7" becomes
             ' CONTENT="7 days".
             PrintLine(1, "<META NAME=" & Chr(34) & "revisit-after" & Chr(34) & " CONTENT=" & Chr(34) & _
-            Me.TextBox7.Text & " days" & Chr(34) & ">")
+            Me.TextBox7.Text.Replace(Chr(34), "&quot;") & " days" & Chr(34) & ">")
         End If
 
         If (Me.TextBox8.Enabled = True And Not Me.TextBox8.Text = "") Then
             PrintLine(1, "<META HTTP-EQUIV=" & Chr(34) & "Refresh" & Chr(34) & " CONTENT=" & Chr(34) & _
-            Me.TextBox8.Text & Chr(34) & ">")
+            Me.TextBox8.Text.Replace(Chr(34), "&quot;") & Chr(34) & ">")
         End If
 
         ' There is no empty check, because the picker always holds a date. The date is written in

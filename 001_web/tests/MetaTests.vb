@@ -104,8 +104,11 @@ Public Class MetaTests
         editor.TextBox1.Text = New String("a"c, 30)
         Assert.Equal("70 characters left.", editor.Label15.Text)
         editor.TextBox2.Text = "kept"
+        editor.ListBox1.Enabled = True
+        editor.ListBox1.SelectedIndex = 0
         Raise(editor, "Button2_Click")
         Assert.Equal("", editor.TextBox1.Text)
         Assert.Equal("kept", editor.TextBox2.Text)
+        Assert.Equal(-1, editor.ListBox1.SelectedIndex)
     End Sub
 End Class
