@@ -25,6 +25,7 @@ Public Class MetaWizard
 
         End Try
         Me.Button2.Enabled = True
+        Me.Button4.Enabled = True
         MemoryManagement.FlushMemory()
 
     End Sub
@@ -59,6 +60,7 @@ Public Class MetaWizard
 
         End Try
         Me.Button1.Enabled = True
+        Me.Button3.Enabled = True
         MemoryManagement.FlushMemory()
 
     End Sub
