@@ -87,10 +87,7 @@ Public Class BrowserTests
     ''' times: one more than the connections a host gets at once.
     ''' </summary>
     Private Shared Function ChecksOverHttp(ByVal results As String, ByVal check As Func(Of String, Boolean)) As List(Of Boolean)
-        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        free.Start()
-        Dim address As String = "http://127.0.0.1:" & CType(free.LocalEndpoint, Net.IPEndPoint).Port & "/"
-        free.Stop()
+        Dim address As String = "http://127.0.0.1:" & StandIn.FreePort() & "/"
         Dim listener As New Net.HttpListener
         listener.Prefixes.Add(address)
         listener.Start()

@@ -11,10 +11,7 @@ Friend Module StandIn
 
     Sub Use()
         If proxy Is Nothing Then
-            Dim free As New TcpListener(IPAddress.Loopback, 0)
-            free.Start()
-            Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
-            free.Stop()
+            Dim port As Integer = FreePort()
             Dim stub As String = Path.Combine(Path.GetDirectoryName(GetType(StandIn).Assembly.Location), "WebServices.exe")
             Dim server As Process = Process.Start(New ProcessStartInfo("mono", """" & stub & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
             server.StandardOutput.ReadLine()
@@ -23,4 +20,14 @@ Friend Module StandIn
         End If
         WebRequest.DefaultWebProxy = proxy
     End Sub
+
+    ''' <summary>
+    ''' A port on this machine that nothing listens on.
+    ''' </summary>
+    Function FreePort() As Integer
+        Dim free As New TcpListener(IPAddress.Loopback, 0)
+        free.Start()
+        FreePort = CType(free.LocalEndpoint, IPEndPoint).Port
+        free.Stop()
+    End Function
 End Module
