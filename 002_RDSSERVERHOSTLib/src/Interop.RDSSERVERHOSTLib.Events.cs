@@ -37,7 +37,7 @@ namespace RDSSERVERHOSTLib
     /// provider named below on the COM object, which then advises one sink per handler.
     /// </summary>
     [global::System.Runtime.InteropServices.ComEventInterface(typeof(_ISAFRemoteDesktopSessionEvents), typeof(_ISAFRemoteDesktopSessionEvents_EventProvider))]
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(16)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisible(false)]
     public interface _ISAFRemoteDesktopSessionEvents_Event
     {
@@ -56,7 +56,7 @@ namespace RDSSERVERHOSTLib
     /// Managed view of the data channel events, served by its own provider.
     /// </summary>
     [global::System.Runtime.InteropServices.ComEventInterface(typeof(_ISAFRemoteDesktopDataChannelEvents), typeof(_ISAFRemoteDesktopDataChannelEvents_EventProvider))]
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(16)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [global::System.Runtime.InteropServices.ComVisible(false)]
     public interface _ISAFRemoteDesktopDataChannelEvents_Event
     {

@@ -4,7 +4,7 @@ namespace RDSSERVERHOSTLib
     /// The DispIds and the declaration order must match the type library. Reordering or renumbering
     /// members changes which COM method gets called.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(4160)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | global::System.Runtime.InteropServices.TypeLibTypeFlags.FDual)]
     [global::System.Runtime.InteropServices.Guid("9D8C82C9-A89F-42C5-8A52-FE2A77B00E82")]
     [global::System.Runtime.InteropServices.ComImport()]
     public interface ISAFRemoteDesktopSession
@@ -24,10 +24,10 @@ namespace RDSSERVERHOSTLib
     /// Dispatch-only event interface. The source raises events by DispId, so these IDs must match
     /// the type library, whatever the method names are.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(4096)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [global::System.Runtime.InteropServices.Guid("434AD1CF-4054-44A8-933F-C69889CA22D7")]
     [global::System.Runtime.InteropServices.ComImport()]
-    [global::System.Runtime.InteropServices.InterfaceType(((global::System.Int16)(2)))]
+    [global::System.Runtime.InteropServices.InterfaceType(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     public interface _ISAFRemoteDesktopSessionEvents
     {
         #region Methods
@@ -53,8 +53,8 @@ namespace RDSSERVERHOSTLib
     /// <summary>
     /// The event interface list is a null-separated string that must end in a double null.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((short)(2)))]
-    [global::System.Runtime.InteropServices.ClassInterface(((short)(0)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
+    [global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
     [global::System.Runtime.InteropServices.ComSourceInterfaces("RDSSERVERHOSTLib._ISAFRemoteDesktopSessionEvents\0\0")]
     [global::System.Runtime.InteropServices.Guid("3D5D6889-14CC-4E28-8464-6B02A26F506D")]
     [global::System.Runtime.InteropServices.ComImport()]
@@ -86,7 +86,7 @@ namespace RDSSERVERHOSTLib
     /// <summary>
     /// Member order and DispIds must match the type library.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(4160)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | global::System.Runtime.InteropServices.TypeLibTypeFlags.FDual)]
     [global::System.Runtime.InteropServices.Guid("8E6E0954-33CE-4945-ACF7-6728D23B2067")]
     [global::System.Runtime.InteropServices.ComImport()]
     public interface ISAFRemoteDesktopChannelMgr
@@ -107,10 +107,10 @@ namespace RDSSERVERHOSTLib
     /// Dispatch-only event interface. The DispId, not the name, decides which method the source
     /// calls.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(4096)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [global::System.Runtime.InteropServices.Guid("59AE79BC-9721-42DF-9396-9D98E7F7A396")]
     [global::System.Runtime.InteropServices.ComImport()]
-    [global::System.Runtime.InteropServices.InterfaceType(((global::System.Int16)(2)))]
+    [global::System.Runtime.InteropServices.InterfaceType(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     public interface _ISAFRemoteDesktopDataChannelEvents
     {
         #region Methods
@@ -130,8 +130,8 @@ namespace RDSSERVERHOSTLib
     /// The event interface list must end in a double null. The class exposes channel events through
     /// _ISAFRemoteDesktopDataChannelEvents_Event.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(2)))]
-    [global::System.Runtime.InteropServices.ClassInterface(((global::System.Int16)(0)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
+    [global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
     [global::System.Runtime.InteropServices.ComSourceInterfaces("RDSSERVERHOSTLib._ISAFRemoteDesktopDataChannelEvents\0\0")]
     [global::System.Runtime.InteropServices.Guid("8C71C09E-3176-4BE6-B294-EA3C41CABB99")]
     [global::System.Runtime.InteropServices.ComImport()]
@@ -166,8 +166,8 @@ namespace RDSSERVERHOSTLib
     /// The data channel manager also implements IRDSThreadBridge. Its notify methods have no DispId
     /// because that interface is bound by vtable, not by dispatch.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(2)))]
-    [global::System.Runtime.InteropServices.ClassInterface(((global::System.Int16)(0)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
+    [global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
     [global::System.Runtime.InteropServices.Guid("92550D33-3272-43B6-B536-2DB08C1D569C")]
     [global::System.Runtime.InteropServices.ComImport()]
     public class TSRDPServerDataChannelMgrClass : ISAFRemoteDesktopChannelMgr, TSRDPServerDataChannelMgr, IRDSThreadBridge
@@ -193,7 +193,7 @@ namespace RDSSERVERHOSTLib
     }
 
     [global::System.Runtime.InteropServices.ComImport()]
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(4160)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | global::System.Runtime.InteropServices.TypeLibTypeFlags.FDual)]
     [global::System.Runtime.InteropServices.Guid("64976FAE-B108-4095-8E59-5874E00E562A")]
     public interface ISAFRemoteDesktopDataChannel
     {
@@ -582,10 +582,10 @@ namespace RDSSERVERHOSTLib
     /// Derives from IUnknown, so calls go by vtable slot. The declaration order of these methods
     /// must not change, and the DispIds play no part in the binding.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(64)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDual)]
     [global::System.Runtime.InteropServices.Guid("35B9A4B1-7CA6-4AEC-8762-1B590056C05D")]
     [global::System.Runtime.InteropServices.ComImport()]
-    [global::System.Runtime.InteropServices.InterfaceType(((global::System.Int16)(1)))]
+    [global::System.Runtime.InteropServices.InterfaceType(global::System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIUnknown)]
     public interface IRDSThreadBridge
     {
         #region Methods
@@ -610,8 +610,8 @@ namespace RDSSERVERHOSTLib
     /// Bodies are provided by the COM runtime. Parameter types and order must match the type
     /// library exactly.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(2)))]
-    [global::System.Runtime.InteropServices.ClassInterface(((global::System.Int16)(0)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
+    [global::System.Runtime.InteropServices.ClassInterface(global::System.Runtime.InteropServices.ClassInterfaceType.None)]
     [global::System.Runtime.InteropServices.Guid("5EA6F67B-7713-45F3-B535-0E03DD637345")]
     [global::System.Runtime.InteropServices.ComImport()]
     public class SAFRemoteDesktopServerHostClass : ISAFRemoteDesktopServerHost, SAFRemoteDesktopServerHost
@@ -662,7 +662,7 @@ namespace RDSSERVERHOSTLib
     /// Member order and DispIds must match the type library. The coclass above repeats the same
     /// signatures.
     /// </summary>
-    [global::System.Runtime.InteropServices.TypeLibType(((global::System.Int16)(4160)))]
+    [global::System.Runtime.InteropServices.TypeLibType(global::System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | global::System.Runtime.InteropServices.TypeLibTypeFlags.FDual)]
     [global::System.Runtime.InteropServices.Guid("C9CCDEB3-A3DD-4673-B495-C1C89494D90E")]
     [global::System.Runtime.InteropServices.ComImport()]
     public interface ISAFRemoteDesktopServerHost
