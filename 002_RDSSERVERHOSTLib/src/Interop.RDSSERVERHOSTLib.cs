@@ -259,13 +259,8 @@ namespace RDSSERVERHOSTLib
         #region Methods
         private void Init()
         {
-            global::System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            // The byte array is the connection point's interface ID in Guid's byte-array layout,
-            // in which the first three fields are little-endian. Edit it only as bytes, never as a
-            // rearranged GUID string.
-            global::System.Guid g = new System.Guid(new byte[] { 188,121,174,89,33,151,223,66,147,150,157,152,231,247,163,150 });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            this.m_ConnectionPoint = ((global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmp));
+            global::System.Guid g = typeof(_ISAFRemoteDesktopDataChannelEvents).GUID;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new global::System.Collections.ArrayList();
         }
         
@@ -285,13 +280,11 @@ namespace RDSSERVERHOSTLib
                 // Every handler gets its own sink and its own Advise, so each has its own cookie
                 // and can be unadvised alone.
                 _ISAFRemoteDesktopDataChannelEvents_SinkHelper sinkHelper = new _ISAFRemoteDesktopDataChannelEvents_SinkHelper();
-                int cookie = 0;
                 // The sink is advised before its delegate is set. An event arriving in between
                 // meets a null delegate and is dropped by the check in ChannelDataReady.
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ChannelDataReadyDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -421,12 +414,8 @@ namespace RDSSERVERHOSTLib
         #region Methods
         private void Init()
         {
-            global::System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            // The byte array is the session events' connection point ID in Guid's byte-array
-            // layout. Edit it only as bytes.
-            global::System.Guid g = new System.Guid(new byte[] { 207,209,74,67,84,64,168,68,147,63,198,152,137,202,34,215 });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out tmp);
-            this.m_ConnectionPoint = ((global::System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmp));
+            global::System.Guid g = typeof(_ISAFRemoteDesktopSessionEvents).GUID;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new global::System.Collections.ArrayList();
         }
         
@@ -442,13 +431,11 @@ namespace RDSSERVERHOSTLib
                     this.Init();
                 }
                 _ISAFRemoteDesktopSessionEvents_SinkHelper sinkHelper = new _ISAFRemoteDesktopSessionEvents_SinkHelper();
-                int cookie = 0;
                 // The delegate is assigned after Advise. A callback in that window hits the null
                 // check in the sink and is ignored.
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ClientConnectedDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -509,11 +496,9 @@ namespace RDSSERVERHOSTLib
                 // The new sink carries only the disconnect delegate. Its connect delegate stays
                 // null, so connect events reaching this sink do nothing.
                 _ISAFRemoteDesktopSessionEvents_SinkHelper sinkHelper = new _ISAFRemoteDesktopSessionEvents_SinkHelper();
-                int cookie = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
-                sinkHelper.m_dwCookie = cookie;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ClientDisconnectedDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
