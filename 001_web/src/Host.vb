@@ -18,10 +18,8 @@ Public Class Host
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim cno As String = Nothing
-        cno = "http://www.jdoqocy.com/click-PUBLISHER_ID-AD_ID"
         ' Without the copy flag, the link stays on the clipboard only while this application runs.
-        Clipboard.SetDataObject(cno)
+        Clipboard.SetDataObject("http://www.jdoqocy.com/click-PUBLISHER_ID-AD_ID")
 
         doits = True
         ' Proceed hides the form instead of closing it, leaving doits set to True.

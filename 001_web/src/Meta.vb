@@ -188,7 +188,6 @@ Public Class Meta
 
         MessageBox.Show("All the selected Meta Tags are generated successfully.", "Done", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
-        Dim myprocess As New Process
         Try
             ' Opens the file with the program the shell associates with it. A Win32Exception means
             ' none could be started. The Finally beeps either way, and the form then closes.

@@ -72,7 +72,6 @@ Public Class Submit
         ' An id with no Case, such as -1 when nothing is selected, leaves lnk as Nothing when it
         ' reaches Navigate.
         Dim lnk As String = Nothing
-        Dim f(1, 1) As String
         Select Case id
             '-------------------- General start ---------------------
             Case 0 : lnk = "http://search.ezilon.com/na_url_submission.htm"

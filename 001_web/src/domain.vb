@@ -26,7 +26,6 @@ Public Class Domain
         Dim myWebReq As WebRequest
         Dim myWebRes As WebResponse
         Dim responseURL As String = Nothing
-        Dim serverinfo As String
         Dim rs As StreamReader
         Dim web As Stream
         Dim temp As String
@@ -58,7 +57,6 @@ Public Class Domain
             myWebReq = WebRequest.Create(responseURL)
 
             myWebRes = myWebReq.GetResponse()
-            serverinfo = myWebRes.Headers("SERVER")
 
         Catch ThisWebException As WebException
             MessageBox.Show(ThisWebException.Message, "Error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -197,8 +195,7 @@ Public Class Domain
 
             domainreg = True
             open_godaddy(dm)
-            Dim ddd As String = "C:\DATA\godaddy.html"
-            Clipboard.SetDataObject(ddd)
+            Clipboard.SetDataObject("C:\DATA\godaddy.html")
 
             Me.Hide()
 

@@ -60,10 +60,8 @@ Public Class serp
 
         'response
         Dim r As WebResponse
-        Dim svr As String = ""
         Try
             r = w.GetResponse
-            svr = r.Headers.Item("SERVER")
         Catch ex As WebException
             MessageBox.Show("Network error!", "Error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Cursor.Current = Cursors.Default
@@ -121,10 +119,8 @@ Public Class serp
 
         'response
         Dim r As WebResponse
-        Dim svr As String = ""
         Try
             r = w.GetResponse
-            svr = r.Headers.Item("SERVER")
         Catch ex As WebException
             MessageBox.Show("Network error!", "Error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Cursor.Current = Cursors.Default
@@ -174,10 +170,8 @@ Public Class serp
 
         'response
         Dim r As WebResponse
-        Dim svr As String = ""
         Try
             r = w.GetResponse
-            svr = r.Headers.Item("SERVER")
         Catch ex As WebException
             MessageBox.Show("Network error!", "Error 101", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Cursor.Current = Cursors.Default
