@@ -182,7 +182,7 @@ Public Class Submit
             ' example, 3000 of 12000 gives 0.25 * 100 = 25. CInt rounds to the nearest whole
             ' number, and Math.Min holds a count beyond the total at 100, the Maximum set in
             ' InitializeStatusBar.
-            StatusBar.progressBar.Value = Math.Min(CInt(Val(e.progress / e.progressMax) * 100), 100)
+            StatusBar.progressBar.Value = Math.Min(CInt(e.progress / e.progressMax * 100), 100)
         End If
     End Sub
 
